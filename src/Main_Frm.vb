@@ -21,7 +21,7 @@ Public Class Main_Frm
     Private OpacityVal As Integer = 0 'Condition Opacity Value
     Private OnOffBTN As String = "ON" 'Condition Selection Button
     Public FTPformFile As String = "OFF"
-    Private ReadOnly updt As String = "https://update.example/2x24/sft/updt/updt_directexplore.html"
+    Private ReadOnly updt As String = My.Settings.cnf_UpdtUrl
     Private ReadOnly WebPageUpdt As String = "https://update.example/product/directexplore/"
     Private ReadOnly versionNow As String = "15"
 

@@ -91,6 +91,15 @@ Namespace My
                 Me("cnf_YposForm") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://update.example/2x24/sft/updt/updt_directexplore.html")>  _
+        Public ReadOnly Property cnf_UpdtUrl() As String
+            Get
+                Return CType(Me("cnf_UpdtUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

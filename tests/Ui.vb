@@ -1,0 +1,155 @@
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+''' <summary>
+''' Runs every test on one thread with a message loop, the thread whose My.Forms default instances
+''' the program's forms use, and answers the message boxes, input boxes and file dialogs that
+''' they open there. The program folder is Application.StartupPath, also the working directory.
+''' </summary>
+Public NotInheritable Class Ui
+    Implements IDisposable
+
+    Private Shared ReadOnly Answers As New Queue(Of String)
+    Public Shared ReadOnly Shown As New List(Of String)
+    Private Shared marshal As Control
+    Public Shared ReadOnly AppDir As String = Application.StartupPath
+    Private Shared ReadOnly Servers As New List(Of Process)
+
+    Public Sub New()
+        Dim ready As New ManualResetEvent(False)
+        Dim loopThread As New Thread(
+            Sub()
+                marshal = New Control()
+                marshal.CreateControl()
+                Dim answering As New Windows.Forms.Timer With {.Interval = 100}
+                AddHandler answering.Tick, AddressOf AnswerDialogs
+                answering.Start()
+                ready.Set()
+                Application.Run()
+            End Sub) With {.IsBackground = True}
+        loopThread.SetApartmentState(ApartmentState.STA)
+        loopThread.Start()
+        ready.WaitOne()
+        Environment.CurrentDirectory = AppDir
+        DirectExplore.My.MySettings.Default("cnf_UpdtUrl") = Serve(Path.Combine(Repo, "stubs", "update"))
+    End Sub
+
+    ''' <summary>The program's default instances, as its own code reaches them.</summary>
+    Friend Shared ReadOnly Property Forms As DirectExplore.My.MyProject.MyForms
+        Get
+            Return DirectExplore.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property Repo As String
+        Get
+            Dim folder As String = AppDomain.CurrentDomain.BaseDirectory
+            Do Until Directory.Exists(Path.Combine(folder, "stubs"))
+                folder = Path.GetDirectoryName(folder.TrimEnd("/"c))
+            Loop
+            Return folder
+        End Get
+    End Property
+
+    ''' <summary>Serves a folder with Python's http.server, as the README starts the update stand-in.</summary>
+    Public Shared Function Serve(folder As String) As String
+        Dim port As Integer = 18000 + Servers.Count
+        Servers.Add(Process.Start(New ProcessStartInfo("python3", "-m http.server " & port & " --bind 127.0.0.1 --directory " & folder) With {.UseShellExecute = False, .RedirectStandardError = True}))
+        Dim url As String = "http://127.0.0.1:" & port & "/updt_directexplore.html"
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        Do
+            Try
+                Using client As New Net.WebClient()
+                    client.DownloadString(url)
+                End Using
+                Return url
+            Catch ex As Net.WebException When watch.ElapsedMilliseconds < 10000
+                Thread.Sleep(100)
+            End Try
+        Loop
+    End Function
+
+    ''' <summary>Runs a test body on the forms' thread; a failure there fails the test.</summary>
+    Public Shared Sub Run(body As Action)
+        Dim failure As ExceptionDispatchInfo = Nothing
+        SyncLock Answers
+            Answers.Clear()
+            Shown.Clear()
+        End SyncLock
+        marshal.Invoke(Sub()
+                           Try
+                               body()
+                           Catch ex As Exception
+                               failure = ExceptionDispatchInfo.Capture(ex)
+                           End Try
+                       End Sub)
+        failure?.Throw()
+    End Sub
+
+    ''' <summary>Queues the answer to the next dialog: a button's DialogResult name, a typed text or a file path.</summary>
+    Public Shared Sub Answer(ParamArray replies As String())
+        SyncLock Answers
+            For Each reply As String In replies
+                Answers.Enqueue(reply)
+            Next
+        End SyncLock
+    End Sub
+
+    ''' <summary>Lets the forms' thread work until the condition holds, for at most 20 seconds.</summary>
+    Public Shared Sub WaitFor(condition As Func(Of Boolean))
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        Do Until condition()
+            If watch.ElapsedMilliseconds > 20000 Then Throw New TimeoutException("Condition not met; dialogs seen: " & String.Join(" | ", Shown))
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>Lets the forms' thread work for a while, to see that nothing happens.</summary>
+    Public Shared Sub Pump(milliseconds As Integer)
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        Do While watch.ElapsedMilliseconds < milliseconds
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Private Shared Sub AnswerDialogs(sender As Object, e As EventArgs)
+        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not box.Visible OrElse Not box.Modal Then Continue For
+            Dim reply As String = ""
+            SyncLock Answers
+                If Answers.Count > 0 Then reply = Answers.Dequeue()
+            End SyncLock
+            Select Case box.GetType().Name
+                Case "MessageBoxForm"
+                    Shown.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                    box.DialogResult = If(reply = "", DialogResult.OK, [Enum].Parse(GetType(DialogResult), reply))
+                Case "DialogForm"
+                    Dim fileName As ComboBox = Every(box).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                    If fileName IsNot Nothing AndAlso reply <> "" Then fileName.Text = reply
+                    Every(box).OfType(Of Button).First(Function(b) {"Open", "OK"}.Contains(b.Text.Replace("&", ""))).PerformClick()
+                Case Else
+                    Shown.Add(box.Text)
+                    box.Controls.OfType(Of TextBox).First().Text = reply
+                    box.DialogResult = If(reply = "", DialogResult.Cancel, DialogResult.OK)
+            End Select
+        Next
+    End Sub
+
+    Private Shared Function Every(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Every(c)))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each server As Process In Servers
+            server.Kill()
+        Next
+    End Sub
+End Class
+
+<CollectionDefinition("UI")>
+Public Class UiCollection
+    Implements ICollectionFixture(Of Ui)
+End Class
