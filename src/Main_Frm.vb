@@ -46,6 +46,20 @@ Public Class Main_Frm
         End Try
     End Sub
 
+    'Shortcuts named by the menu tooltips
+    Private Sub Main_Frm_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+        If Not e.Control Then Exit Sub
+        Select Case e.KeyCode
+            Case Keys.P : OpenRecentProject_Mnu.PerformClick()
+            Case Keys.O : NewDirectories_Mnu.ShowDropDown()
+            Case Keys.C : Cascade_Mnu.PerformClick()
+            Case Keys.V : Vertical_Mnu.PerformClick()
+            Case Keys.H : Horizontale_Mnu.PerformClick()
+            Case Keys.X : CloseAllChild_Mnu.PerformClick()
+            Case Keys.F : ReplaceFenBTN_Mnu.PerformClick()
+        End Select
+    End Sub
+
     'Form Load MDI
     Private Sub Main_Frm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
@@ -433,12 +447,10 @@ Public Class Main_Frm
             If ZipFTPonoff_Txt.Text = "OFF" Then
                 If Directory.Exists(operationRepZip_Txt.Text) Then
                     Dim NameFolderZip As String = operationRepZip_Txt.Text
-                    ' Worked example: for "C:\Data\Photos", LastIndexOf("\") is 7, so Substring(7,
-                    ' 14 - 7) gives "\Photos", and the Replace below strips the slash to "Photos".
-                    ' The archive then becomes "C:\Data\Photos\Photos.zip", inside the folder
-                    ' being zipped.
-                    NameFolderZip = NameFolderZip.Substring(NameFolderZip.LastIndexOf("\"), NameFolderZip.Length - NameFolderZip.LastIndexOf("\"))
-                    NameFolderZip = Replace(NameFolderZip, "\", "")
+                    ' Worked example: for "C:\Data\Photos", the last "\" or "/" is at 7, so Substring(8)
+                    ' gives "Photos"; "/tmp/data" and "/\tmp\data" give "data". The archive then
+                    ' becomes "C:\Data\Photos\Photos.zip", inside the folder being zipped.
+                    NameFolderZip = NameFolderZip.Substring(NameFolderZip.LastIndexOfAny({"\"c, "/"c}) + 1)
 
                     Dim p As New Process()
                     Dim psi As New ProcessStartInfo()

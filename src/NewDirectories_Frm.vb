@@ -127,11 +127,10 @@ Public Class NewDirectories_Frm
         End Try
     End Sub
     Private Sub RenamTEXTform(TextAffich As String)
-        ' Keeps the text after the last backslash, so "C:\Data\Photos" gives the title "Photos"
-        ' and "C:\" gives an empty title. The path must contain a backslash, or Substring(-1)
-        ' throws.
-        Dim nom As String = TextAffich.Substring(TextAffich.LastIndexOf("\"))
-        nom = Replace(nom, "\", "")
+        ' Keeps the text after the last "\" or "/", so "C:\Data\Photos" and "/home/Photos" give
+        ' the title "Photos", and "C:\" gives an empty title. A path with neither separator keeps
+        ' its whole text.
+        Dim nom As String = TextAffich.Substring(TextAffich.LastIndexOfAny({"\"c, "/"c}) + 1)
         Me.Text = nom
     End Sub
 

@@ -1,3 +1,5 @@
+Imports System.IO.Compression
+
 <Collection("UI")>
 Public Class MainWindowTests
 
@@ -10,6 +12,127 @@ Public Class MainWindowTests
                    Assert.True(main.IsMdiContainer)
                    Assert.True(Directory.Exists(Path.Combine(Ui.AppDir, "backup")))
                    Assert.Empty(Ui.Shown)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VerifyUpdateComparesThePublishedVersionWithItsOwn()
+        Ui.Run(Sub()
+                   Ui.Forms.Main_Frm.Show()
+                   Ui.Forms.Main_Frm.UpdateVerifclik_Mnu.PerformClick()
+                   Ui.WaitFor(Function() Ui.Shown.Count = 1)
+                   Assert.Equal("No update available.", Ui.Shown(0))
+
+                   Dim published As String = DirectExplore.My.MySettings.Default.cnf_UpdtUrl
+                   Dim folder As String = Ui.NewFolder()
+                   File.WriteAllText(Path.Combine(folder, "updt_directexplore.html"), "16")
+                   Try
+                       Ui.Forms.Main_Frm.Close()
+                       DirectExplore.My.MySettings.Default("cnf_UpdtUrl") = Ui.Serve(folder)
+                       Ui.Answer("No")
+                       Ui.Forms.Main_Frm.Show()
+                       Ui.WaitFor(Function() Ui.Shown.Count = 2)
+                       Assert.Equal("An update is available for the software DirectExplore", Ui.Shown(1))
+                   Finally
+                       DirectExplore.My.MySettings.Default("cnf_UpdtUrl") = published
+                       Ui.Forms.Main_Frm.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CleanBackupFolderEmptiesIt()
+        Ui.Run(Sub()
+                   Ui.Forms.Main_Frm.Show()
+                   Dim backup As String = Path.Combine(Ui.AppDir, "backup")
+                   File.WriteAllText(Path.Combine(backup, "old.txt"), "x")
+                   File.WriteAllText(Path.Combine(backup, "NOEXT"), "x")
+                   Ui.Forms.Main_Frm.CleanBackup_Mnu.PerformClick()
+                   Ui.WaitFor(Function() Directory.GetFiles(backup).Length = 0)
+                   Assert.Equal({"Folder cleanup ok"}, Ui.Shown)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingDeletesTheListingsAndSavesTheWindowPlace()
+        Ui.Run(Sub()
+                   Dim main = Ui.Forms.Main_Frm
+                   main.Show()
+                   main.Width = 700
+                   File.WriteAllText(Path.Combine(Ui.AppDir, "listing.ica"), "")
+                   File.WriteAllText(Path.Combine(Ui.AppDir, "kept.txt"), "")
+                   main.Close()
+                   Ui.WaitFor(Function() Not File.Exists(Path.Combine(Ui.AppDir, "listing.ica")))
+                   Assert.True(File.Exists(Path.Combine(Ui.AppDir, "kept.txt")))
+                   Assert.Equal(700, DirectExplore.My.MySettings.Default.cnf_WithForm)
+                   File.Delete(Path.Combine(Ui.AppDir, "kept.txt"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SevenZipZipsTheActiveLocalFolderIntoItself()
+        Ui.Run(Sub()
+                   Dim folder As String = Ui.NewFolder("a.txt", "b.log")
+                   Dim main = Ui.Forms.Main_Frm
+                   main.Show()
+                   main.ValOpenDirectorySysteme = "ON"
+                   main.OpenDirectorySysteme = folder
+                   main.OpenDirectoryLSB()
+                   Ui.Forms.Main_Frm.Zip_Mnu.PerformClick()
+                   Dim archive As String = Path.Combine(folder, "data.zip")
+                   Ui.WaitFor(Function() ZipHolds(archive, "data/a.txt", "data/b.log"))
+                   Assert.Equal({"Archive create successful"}, Ui.Shown)
+                   main.CloseAllChild_Mnu.PerformClick()
+               End Sub)
+    End Sub
+
+    Private Shared Function ZipHolds(archive As String, ParamArray names As String()) As Boolean
+        Try
+            Using zip As ZipArchive = ZipFile.OpenRead(archive)
+                Return names.All(Function(n) zip.Entries.Any(Function(entry) entry.FullName = n))
+            End Using
+        Catch ex As IOException
+            Return False
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub FileErrorWithoutALogSaysSo()
+        Ui.Run(Sub()
+                   File.Delete(Path.Combine(Ui.AppDir, "errorFile.log"))
+                   Ui.Forms.Main_Frm.Show()
+                   Ui.Forms.Main_Frm.SprErrorFile_Mnu.PerformClick()
+                   Ui.WaitFor(Function() Ui.Shown.Count = 1)
+                   Assert.Equal("No error log file.", Ui.Shown(0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ShortcutsDoWhatTheirMenuItemsDo()
+        Ui.Run(Sub()
+                   Dim main = Ui.Forms.Main_Frm
+                   main.Show()
+                   Ui.OpenFolder(Ui.NewFolder())
+                   Ui.OpenFolder(Ui.NewFolder())
+                   Dim press = Sub(key As Keys) main.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {New KeyEventArgs(Keys.Control Or key)})
+
+                   press(Keys.V)
+                   Assert.Equal(1, main.MdiChildren.Select(Function(c) c.Top).Distinct().Count())
+                   press(Keys.H)
+                   Assert.Equal(1, main.MdiChildren.Select(Function(c) c.Left).Distinct().Count())
+                   main.MdiChildren(0).Location = New Drawing.Point(40, 40)
+                   press(Keys.F)
+                   Assert.Equal(1, main.MdiChildren.Select(Function(c) c.Left).Distinct().Count())
+                   press(Keys.C)
+                   Assert.Equal(2, main.MdiChildren.Select(Function(c) c.Left).Distinct().Count())
+                   press(Keys.O)
+                   Assert.True(main.NewDirectories_Mnu.DropDown.Visible)
+                   main.NewDirectories_Mnu.HideDropDown()
+                   press(Keys.P)
+                   Assert.True(Ui.Forms.OpenRecentProject_Frm.Visible)
+                   Ui.Forms.OpenRecentProject_Frm.Close()
+                   press(Keys.X)
+                   Assert.Empty(main.MdiChildren)
                End Sub)
     End Sub
 End Class

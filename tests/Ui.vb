@@ -18,19 +18,25 @@ Public NotInheritable Class Ui
 
     Public Sub New()
         Dim ready As New ManualResetEvent(False)
+        Dim failure As Exception = Nothing
         Dim loopThread As New Thread(
             Sub()
-                marshal = New Control()
-                marshal.CreateControl()
-                Dim answering As New Windows.Forms.Timer With {.Interval = 100}
-                AddHandler answering.Tick, AddressOf AnswerDialogs
-                answering.Start()
+                Try
+                    marshal = New Control()
+                    marshal.CreateControl()
+                    Dim answering As New Windows.Forms.Timer With {.Interval = 100}
+                    AddHandler answering.Tick, AddressOf AnswerDialogs
+                    answering.Start()
+                Catch ex As Exception
+                    failure = ex
+                End Try
                 ready.Set()
-                Application.Run()
+                If failure Is Nothing Then Application.Run()
             End Sub) With {.IsBackground = True}
         loopThread.SetApartmentState(ApartmentState.STA)
         loopThread.Start()
         ready.WaitOne()
+        If failure IsNot Nothing Then Throw New InvalidOperationException("No display for the forms (DISPLAY)", failure)
         Environment.CurrentDirectory = AppDir
         DirectExplore.My.MySettings.Default("cnf_UpdtUrl") = Serve(Path.Combine(Repo, "stubs", "update"))
     End Sub
@@ -68,6 +74,28 @@ Public NotInheritable Class Ui
                 Thread.Sleep(100)
             End Try
         Loop
+    End Function
+
+    ''' <summary>A new folder under the temporary folder, holding files whose text is their name.</summary>
+    Public Shared Function NewFolder(ParamArray files As String()) As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "de-" & Guid.NewGuid().ToString("N").Substring(0, 8), "data")
+        Directory.CreateDirectory(folder)
+        For Each name As String In files
+            File.WriteAllText(Path.Combine(folder, name), name)
+        Next
+        Return folder
+    End Function
+
+    ''' <summary>New Window > File Directory, the folder typed in its box, then Open.</summary>
+    Friend Shared Function OpenFolder(folder As String) As DirectExplore.NewDirectories_Frm
+        Dim main = Forms.Main_Frm
+        main.Show()
+        Dim before = main.MdiChildren
+        main.NewDirLOCAL_Mnu.PerformClick()
+        Dim window = CType(main.MdiChildren.Except(before).Single(), DirectExplore.NewDirectories_Frm)
+        window.URLdirectories_Txt.Text = folder
+        window.SelectNewDirectories_Btn.PerformClick()
+        Return window
     End Function
 
     ''' <summary>Runs a test body on the forms' thread; a failure there fails the test.</summary>
