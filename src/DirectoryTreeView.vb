@@ -28,8 +28,8 @@ Class DirectoryTreeView
     Public Sub AddDirectories(ByVal tn As TreeNode)
         ' Remove any dummy nodes (none right now)
         tn.Nodes.Clear()
-        ' Get the path
-        Dim path As String = tn.FullPath
+        ' Get the path; below the root "/" the tree gives "/\tmp", which Mono takes for a UNC path
+        Dim path As String = tn.FullPath.Replace("/\", "/")
         ' Use a DirectoryInfo object to access subdirectories
         Dim di As New DirectoryInfo(path)
         Dim diSub As DirectoryInfo

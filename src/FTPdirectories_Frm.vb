@@ -372,7 +372,7 @@ Public Class FTPdirectories_Frm
             objFTP.UserName = Main_Frm.FTPusername_Txt.Text
             objFTP.Password = Main_Frm.FTPpwd_Txt.Text
             objFTP.Connect()
-            objFTP.CreateDirectory(nameDir)
+            objFTP.DeleteDirectory(nameDir)
             objFTP.Close()
         Catch ex As Exception
             NbrFileInDirectory.Text = ex.ToString

@@ -94,7 +94,7 @@ Public Class NewDirectories_Frm
                 ' ".Choice Ext" placeholder. The extension is typed without its dot and compared
                 ' exactly, so case matters: filter "txt" keeps "report.txt" but not "report.TXT".
                 If SelectEXT_Txt.Text <> "" And SelectEXT_Txt.Text <> ".Choice Ext" Then
-                    Dim Text As String = FilesDirectory.ToString
+                    Dim Text As String = FilesDirectory.Name
                     Dim Mot As String = "." ' chaine de caractere  recherhcer
                     ' InStr is 1-based and returns 0 when there is no dot. Comparing 0 with
                     ' Nothing is true, so while a filter is set, files without a dot are left out.
@@ -107,12 +107,12 @@ Public Class NewDirectories_Frm
                         Dim Longeur As Integer = Text.Length - Text.LastIndexOf(".")
                         Dim ValExt As String = Text.Substring(Text.LastIndexOf("."), Longeur)
                         If ValExt = "." & SelectEXT_Txt.Text Then
-                            AffichDirectories_Lsb.Items.Add(FilesDirectory.ToString) ' affichage des fichiers du répertoire
+                            AffichDirectories_Lsb.Items.Add(FilesDirectory.Name) ' affichage des fichiers du répertoire
                         End If
 
                     End If
                 Else
-                    AffichDirectories_Lsb.Items.Add(FilesDirectory.ToString) ' affichage des fichiers du répertoire
+                    AffichDirectories_Lsb.Items.Add(FilesDirectory.Name) ' affichage des fichiers du répertoire
                 End If
 
             Next
@@ -219,7 +219,7 @@ Public Class NewDirectories_Frm
                     URLdirectories_Txt.Text = FBD2.SelectedPath ' Attribut le répertoire sélectionné dans l'objet
                     Dim TheFilesDirectory = New DirectoryInfo(FBD2.SelectedPath) ' Choix du répertoire
                     For Each FilesDirectory As FileInfo In TheFilesDirectory.GetFiles()
-                        AffichDirectories_Lsb.Items.Add(FilesDirectory.ToString) ' affichage des fichiers du répertoire
+                        AffichDirectories_Lsb.Items.Add(FilesDirectory.Name) ' affichage des fichiers du répertoire
                     Next
                     RenamTEXTform(FBD2.SelectedPath) 'Renomer le titre du formulaire
 

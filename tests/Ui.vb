@@ -98,6 +98,12 @@ Public NotInheritable Class Ui
         Return window
     End Function
 
+    ''' <summary>Raises a control's event as a click, double-click or pointer move of the user does.</summary>
+    Public Shared Sub Raise(target As Control, handler As String, Optional args As EventArgs = Nothing)
+        If args Is Nothing Then args = If(handler = "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 1, 1, 0), EventArgs.Empty)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
     ''' <summary>Runs a test body on the forms' thread; a failure there fails the test.</summary>
     Public Shared Sub Run(body As Action)
         Dim failure As ExceptionDispatchInfo = Nothing
@@ -159,7 +165,6 @@ Public NotInheritable Class Ui
                     If fileName IsNot Nothing AndAlso reply <> "" Then fileName.Text = reply
                     Every(box).OfType(Of Button).First(Function(b) {"Open", "OK"}.Contains(b.Text.Replace("&", ""))).PerformClick()
                 Case Else
-                    Shown.Add(box.Text)
                     box.Controls.OfType(Of TextBox).First().Text = reply
                     box.DialogResult = If(reply = "", DialogResult.Cancel, DialogResult.OK)
             End Select
@@ -173,6 +178,12 @@ Public NotInheritable Class Ui
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each server As Process In Servers
             server.Kill()
+        Next
+        For Each made As String In {"backup", "Conftp"}
+            If Directory.Exists(Path.Combine(AppDir, made)) Then Directory.Delete(Path.Combine(AppDir, made), True)
+        Next
+        For Each made As String In {"project.log", "errorFile.log"}
+            File.Delete(Path.Combine(AppDir, made))
         Next
     End Sub
 End Class
