@@ -129,9 +129,9 @@ Public Class Main_Frm
 
     Private Sub TopNotop_Mnu_Click(sender As Object, e As EventArgs) Handles TopNotop_Mnu.Click
         Try
-            ' The menu text doubles as the TopMost state, so changing the item text changes how
-            ' the toggle behaves.
-            If TopNotop_Mnu.Text = "Top" Then
+            ' The menu text, read without its "&" mnemonic, doubles as the TopMost state, so
+            ' changing the item text changes how the toggle behaves.
+            If TopNotop_Mnu.Text.Replace("&", "") = "Top" Then
                 Me.TopMost = True
                 TopNotop_Mnu.Text = "No Top"
             Else

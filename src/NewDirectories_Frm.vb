@@ -193,7 +193,7 @@ Public Class NewDirectories_Frm
 #Region "TXTBOX"
 
 
-    Private Sub URLdirectories_Txt_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub URLdirectories_Txt_DoubleClick(sender As Object, e As EventArgs) Handles URLdirectories_Txt.DoubleClick
         URLdirectories_Txt.Text = ""
     End Sub
 

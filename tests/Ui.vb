@@ -99,7 +99,7 @@ Public NotInheritable Class Ui
     End Function
 
     ''' <summary>Raises a control's event as a click, double-click or pointer move of the user does.</summary>
-    Public Shared Sub Raise(target As Control, handler As String, Optional args As EventArgs = Nothing)
+    Public Shared Sub Raise(target As Object, handler As String, Optional args As EventArgs = Nothing)
         If args Is Nothing Then args = If(handler = "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 1, 1, 0), EventArgs.Empty)
         target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
@@ -161,6 +161,8 @@ Public NotInheritable Class Ui
                     Shown.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
                     box.DialogResult = If(reply = "", DialogResult.OK, [Enum].Parse(GetType(DialogResult), reply))
                 Case "DialogForm"
+                    Dim owner As Object = box.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)
+                    If TypeOf owner Is FolderBrowserDialog Then GetType(FolderBrowserDialog).GetField("selectedPath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(owner, reply)
                     Dim fileName As ComboBox = Every(box).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
                     If fileName IsNot Nothing AndAlso reply <> "" Then fileName.Text = reply
                     Every(box).OfType(Of Button).First(Function(b) {"Open", "OK"}.Contains(b.Text.Replace("&", ""))).PerformClick()
@@ -182,7 +184,7 @@ Public NotInheritable Class Ui
         For Each made As String In {"backup", "Conftp"}
             If Directory.Exists(Path.Combine(AppDir, made)) Then Directory.Delete(Path.Combine(AppDir, made), True)
         Next
-        For Each made As String In {"project.log", "errorFile.log"}
+        For Each made As String In Directory.GetFiles(AppDir, "*.ica").Concat({"project.log", "errorFile.log"})
             File.Delete(Path.Combine(AppDir, made))
         Next
     End Sub
