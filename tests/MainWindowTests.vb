@@ -135,4 +135,67 @@ Public Class MainWindowTests
                    Assert.Empty(main.MdiChildren)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub WindowLayoutIsRememberedAndReappliedAndTheWindowMenuToggles()
+        Ui.Run(Sub()
+                   Dim main = Ui.Forms.Main_Frm
+                   main.Show()
+                   main.CloseAllChild_Mnu.PerformClick()
+                   Ui.OpenFolder(Ui.NewFolder())
+                   Ui.OpenFolder(Ui.NewFolder())
+                   main.Vertical_Mnu.PerformClick()
+                   Dim third = Ui.OpenFolder(Ui.NewFolder())
+                   Dim tiled = Function() main.MdiChildren.Select(Function(c) c.Top).Distinct().Count() = 1 AndAlso main.MdiChildren.Select(Function(c) c.Left).Distinct().Count() = main.MdiChildren.Length
+                   Assert.True(tiled())
+                   main.MdiChildren(0).Location = New Drawing.Point(25, 60)
+                   main.ReplaceFenBTN_Mnu.PerformClick()
+                   Assert.True(tiled())
+                   main.MdiChildren(0).Location = New Drawing.Point(25, 60)
+                   main.Height -= 40
+                   Assert.True(tiled())
+                   main.MdiChildren.First(Function(c) c IsNot third).Location = New Drawing.Point(25, 60)
+                   third.Close()
+                   Assert.True(tiled())
+
+                   main.TopNotop_Mnu.PerformClick()
+                   Assert.Equal({"True", "No Top"}, {main.TopMost.ToString(), main.TopNotop_Mnu.Text})
+                   main.TopNotop_Mnu.PerformClick()
+                   Assert.Equal({"False", "Top"}, {main.TopMost.ToString(), main.TopNotop_Mnu.Text})
+                   main.Opacity_Mnu.PerformClick()
+                   Assert.Equal(0.3, main.Opacity, 2)
+                   main.Opacity_Mnu.PerformClick()
+                   Assert.Equal(1.0, main.Opacity, 2)
+                   main.CloseAllChild_Mnu.PerformClick()
+                   Assert.Empty(main.MdiChildren)
+                   Assert.Empty(Ui.Shown)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SystemDirectoryItemsListTheirFolders()
+        Ui.Run(Sub()
+                   Dim main = Ui.Forms.Main_Frm
+                   main.Show()
+                   Dim items As New Dictionary(Of ToolStripMenuItem, String) From {
+                       {main.DesktopBTN_Mnu, FileIO.SpecialDirectories.Desktop},
+                       {main.MyDocBTN_Mnu, FileIO.SpecialDirectories.MyDocuments},
+                       {main.MySongBTN_Mnu, FileIO.SpecialDirectories.MyMusic},
+                       {main.MyPictureBTN_Mnu, FileIO.SpecialDirectories.MyPictures},
+                       {main.TempsBTN_Mnu, FileIO.SpecialDirectories.Temp},
+                       {main.SaveBTN_Mnu, Ui.AppDir & "\backup"}}
+                   Dim made = items.Values.Where(Function(folder) Not Directory.Exists(folder)).ToList()
+                   For Each item In items
+                       Directory.CreateDirectory(item.Value)
+                       Dim before = main.MdiChildren
+                       item.Key.PerformClick()
+                       Dim window = CType(main.MdiChildren.Except(before).Single(), DirectExplore.NewDirectories_Frm)
+                       Assert.Equal(item.Value, window.URLdirectories_Txt.Text)
+                       Assert.Equal(Path.GetFileName(item.Value.Replace("\", "/")), window.Text)
+                   Next
+                   Assert.Empty(Ui.Shown)
+                   main.CloseAllChild_Mnu.PerformClick()
+                   made.ForEach(Sub(folder) Directory.Delete(folder))
+               End Sub)
+    End Sub
 End Class
