@@ -4,6 +4,7 @@
 ''' </summary>
 <Collection("UI")>
 Public Class FtpTests
+    Implements IDisposable
     Private Const Root As String = "/tmp/directexplore-ftp"
     Private ReadOnly folder As String = "t" & Guid.NewGuid().ToString("N").Substring(0, 8)
 
@@ -12,6 +13,10 @@ Public Class FtpTests
             Return Path.Combine(Root, folder)
         End Get
     End Property
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Directory.Exists(ServerFolder) Then Directory.Delete(ServerFolder, True)
+    End Sub
 
     ''' <summary>New Window > FTP Directory, the settings typed in, then OPEN FTP on this test's folder.</summary>
     Private Function Connect(ParamArray files As String()) As DirectExplore.FTPdirectories_Frm
