@@ -24,11 +24,7 @@ Public Class FtpTests
         For Each name As String In files
             File.WriteAllText(Path.Combine(ServerFolder, name), "server " & name)
         Next
-        Dim main = Ui.Forms.Main_Frm
-        main.Show()
-        Dim before = main.MdiChildren
-        main.NewDirFTP_Mnu.PerformClick()
-        Dim ftp = CType(main.MdiChildren.Except(before).Single(), DirectExplore.FTPdirectories_Frm)
+        Dim ftp = CType(Ui.NewChild(Ui.Forms.Main_Frm.NewDirFTP_Mnu), DirectExplore.FTPdirectories_Frm)
         ftp.OpnPANOCnf_Mnu.PerformClick()
         ftp.FTPurl_Txt.Text = "127.0.0.1"
         ftp.FTPdir_Txt.Text = "/" & folder & "/"

@@ -187,9 +187,7 @@ Public Class MainWindowTests
                    Dim made = items.Values.Where(Function(folder) Not Directory.Exists(folder)).ToList()
                    For Each item In items
                        Directory.CreateDirectory(item.Value)
-                       Dim before = main.MdiChildren
-                       item.Key.PerformClick()
-                       Dim window = CType(main.MdiChildren.Except(before).Single(), DirectExplore.NewDirectories_Frm)
+                       Dim window = CType(Ui.NewChild(item.Key), DirectExplore.NewDirectories_Frm)
                        Assert.Equal(item.Value, window.URLdirectories_Txt.Text)
                        Assert.Equal(Path.GetFileName(item.Value.Replace("\", "/")), window.Text)
                    Next

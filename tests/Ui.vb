@@ -86,13 +86,18 @@ Public NotInheritable Class Ui
         Return folder
     End Function
 
-    ''' <summary>New Window > File Directory, the folder typed in its box, then Open.</summary>
-    Friend Shared Function OpenFolder(folder As String) As DirectExplore.NewDirectories_Frm
+    ''' <summary>Clicks a menu item of the shown main window and returns the child window it opens.</summary>
+    Public Shared Function NewChild(item As ToolStripMenuItem) As Form
         Dim main = Forms.Main_Frm
         main.Show()
         Dim before = main.MdiChildren
-        main.NewDirLOCAL_Mnu.PerformClick()
-        Dim window = CType(main.MdiChildren.Except(before).Single(), DirectExplore.NewDirectories_Frm)
+        item.PerformClick()
+        Return main.MdiChildren.Except(before).Single()
+    End Function
+
+    ''' <summary>New Window > File Directory, the folder typed in its box, then Open.</summary>
+    Friend Shared Function OpenFolder(folder As String) As DirectExplore.NewDirectories_Frm
+        Dim window = CType(NewChild(Forms.Main_Frm.NewDirLOCAL_Mnu), DirectExplore.NewDirectories_Frm)
         window.URLdirectories_Txt.Text = folder
         window.SelectNewDirectories_Btn.PerformClick()
         Return window
