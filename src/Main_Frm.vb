@@ -475,7 +475,8 @@ Public Class Main_Frm
     End Sub
 
     Private Sub ConfFormSizeAxesOpen()
-        'Resize from app setting
+        'Resize from app setting; Manual keeps the saved place, which CenterScreen would replace under Mono
+        Me.StartPosition = FormStartPosition.Manual
         Me.Width = My.Settings.cnf_WithForm
         Me.Height = My.Settings.cnf_HeightForm
         Me.Location = New Point(My.Settings.cnf_XposForm, My.Settings.cnf_YposForm)

@@ -6,11 +6,17 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartLoadsTheMainFormAndMakesTheBackupFolder()
         Ui.Run(Sub()
+                   Ui.Forms.Main_Frm.Close()
+                   File.WriteAllLines(Path.Combine(Ui.AppDir, "project.log"), {"/saved.prj"})
+                   Dim settings = DirectExplore.My.MySettings.Default
+                   settings.cnf_WithForm = 640
+                   settings.cnf_XposForm = 12
                    Dim main = Ui.Forms.Main_Frm
                    main.Show()
                    Ui.Pump(1500)
-                   Assert.True(main.IsMdiContainer)
+                   Assert.Equal({640, 12}, {main.Width, main.Left})
                    Assert.True(Directory.Exists(Path.Combine(Ui.AppDir, "backup")))
+                   Assert.Equal({"/saved.prj"}, main.VerifNameProject_Lsb.Items.Cast(Of String))
                    Assert.Empty(Ui.Shown)
                End Sub)
     End Sub
