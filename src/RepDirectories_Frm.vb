@@ -29,10 +29,10 @@ Public Class RepDirectories_Frm
 
     Public Sub DirectoryTreeViewOnAfterSelect(ByVal obj As Object, ByVal tvea As TreeViewEventArgs)
         ' Below the root "/" the tree gives "/\tmp", which Mono takes for a UNC path.
-        flvFiles.ShowFiles(tvea.Node.FullPath.Replace("/\", "/"))
+        DirWorkFile = tvea.Node.FullPath.Replace("/\", "/")
+        flvFiles.ShowFiles(DirWorkFile)
         ' Selecting a folder clears the chosen file name, so move and copy do nothing until a file
         ' is chosen again.
-        DirWorkFile = tvea.Node.FullPath.Replace("/\", "/")
         Main_Frm.operationRepZip_Txt.Text = DirWorkFile
         Main_Frm.ZipFTPonoff_Txt.Text = "OFF"
         Main_Frm.NameFile_Txt.Text = ""
