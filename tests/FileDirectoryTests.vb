@@ -1,10 +1,6 @@
 <Collection("UI")>
 Public Class FileDirectoryTests
 
-    Private Shared Function Listed(window As DirectExplore.NewDirectories_Frm) As String()
-        Return window.AffichDirectories_Lsb.Items.Cast(Of String).OrderBy(Function(n) n).ToArray()
-    End Function
-
     Private Shared Sub Pick(window As DirectExplore.NewDirectories_Frm, name As String)
         window.AffichDirectories_Lsb.SelectedItem = name
         Ui.Raise(window.AffichDirectories_Lsb, "OnClick")
@@ -15,7 +11,7 @@ Public Class FileDirectoryTests
         Ui.Run(Sub()
                    Dim folder As String = Ui.NewFolder("a.txt", "b.txt", "c")
                    Dim window = Ui.OpenFolder(folder)
-                   Assert.Equal({"a.txt", "b.txt", "c"}, Listed(window))
+                   Assert.Equal({"a.txt", "b.txt", "c"}, Ui.Listed(window.AffichDirectories_Lsb))
                    Assert.Equal("data", window.Text)
                    Assert.Equal("[ 3 ]", window.NbrFileInDirectory.Text)
                    Assert.Empty(Ui.Shown)
@@ -31,7 +27,7 @@ Public Class FileDirectoryTests
                    Ui.Answer(folder)
                    window.SelectNewDirectories_Btn.PerformClick()
                    Assert.Equal(folder, window.URLdirectories_Txt.Text)
-                   Assert.Equal({"picked.txt"}, Listed(window))
+                   Assert.Equal({"picked.txt"}, Ui.Listed(window.AffichDirectories_Lsb))
                    Assert.Equal("data", window.Text)
                    window.Close()
                End Sub)
@@ -57,12 +53,12 @@ Public Class FileDirectoryTests
                    Assert.Equal("", window.SelectEXT_Txt.Text)
                    window.SelectEXT_Txt.Text = "txt"
                    window.RFRSH_Btn.PerformClick()
-                   Assert.Equal({"a.txt"}, Listed(window))
+                   Assert.Equal({"a.txt"}, Ui.Listed(window.AffichDirectories_Lsb))
                    Assert.Equal("[ 1 ]", window.NbrFileInDirectory.Text)
                    Ui.Raise(window.SelectEXT_Txt, "OnDoubleClick")
                    Assert.Equal("", window.SelectEXT_Txt.Text)
                    window.RFRSH_Btn.PerformClick()
-                   Assert.Equal(4, Listed(window).Length)
+                   Assert.Equal(4, Ui.Listed(window.AffichDirectories_Lsb).Length)
                    window.Close()
                End Sub)
     End Sub
@@ -89,12 +85,12 @@ Public Class FileDirectoryTests
                    here.DeplaceFile_Btn.PerformClick()
                    Assert.True(File.Exists(Path.Combine(target, "moved.txt")))
                    source.RFRSH_Btn.PerformClick()
-                   Assert.Equal({"copied.txt"}, Listed(source))
+                   Assert.Equal({"copied.txt"}, Ui.Listed(source.AffichDirectories_Lsb))
 
                    Pick(source, "copied.txt")
                    here.CopyFile_Btn.PerformClick()
-                   Assert.Equal({"copied.txt"}, Listed(source))
-                   Dim prefixed As String = Listed(here).Single(Function(n) n.EndsWith("_copied.txt"))
+                   Assert.Equal({"copied.txt"}, Ui.Listed(source.AffichDirectories_Lsb))
+                   Dim prefixed As String = Ui.Listed(here.AffichDirectories_Lsb).Single(Function(n) n.EndsWith("_copied.txt"))
                    Assert.Matches("^\d\d\.\d\d\.\d\d_copied\.txt$", prefixed)
                    Assert.Equal("copied.txt", File.ReadAllText(Path.Combine(target, prefixed)))
                    Assert.Equal("[ 3 ]", here.NbrFileInDirectory.Text)
@@ -111,7 +107,7 @@ Public Class FileDirectoryTests
                    File.WriteAllText(Path.Combine(backup, "doomed.txt"), "older")
                    Pick(window, "doomed.txt")
                    window.SuppressFile_Btn.PerformClick()
-                   Assert.Empty(Listed(window))
+                   Assert.Empty(Ui.Listed(window.AffichDirectories_Lsb))
                    Assert.False(File.Exists(Path.Combine(folder, "doomed.txt")))
                    Assert.Contains(Directory.GetFiles(backup, "*_doomed.txt"), Function(f) File.ReadAllText(f) = "doomed.txt")
                    window.Close()
@@ -126,7 +122,7 @@ Public Class FileDirectoryTests
                    Dim window = Ui.OpenFolder(folder)
                    Dim drop = Sub() Ui.Raise(window, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {dropped}), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy))
                    drop()
-                   Assert.Equal({"dropped.txt"}, Listed(window))
+                   Assert.Equal({"dropped.txt"}, Ui.Listed(window.AffichDirectories_Lsb))
                    Assert.Empty(Ui.Shown)
                    drop()
                    Assert.Equal({"The file exists in the directory!"}, Ui.Shown)

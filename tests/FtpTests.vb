@@ -34,10 +34,6 @@ Public Class FtpTests
         Return ftp
     End Function
 
-    Private Shared Function Listed(ftp As DirectExplore.FTPdirectories_Frm) As String()
-        Return ftp.AffichDirectoriesFTP_Lsb.Items.Cast(Of Object).Select(Function(i) i.ToString()).OrderBy(Function(n) n).ToArray()
-    End Function
-
     Private Shared Sub Pick(ftp As DirectExplore.FTPdirectories_Frm, name As String, Optional handler As String = "OnClick")
         ftp.AffichDirectoriesFTP_Lsb.SelectedItem = name
         Ui.Raise(ftp.AffichDirectoriesFTP_Lsb, handler)
@@ -47,7 +43,7 @@ Public Class FtpTests
     Public Sub OpenFtpListsTheDirectory()
         Ui.Run(Sub()
                    Dim ftp = Connect("a.txt", "b.txt")
-                   Assert.Equal({"a.txt", "b.txt"}, Listed(ftp))
+                   Assert.Equal({"a.txt", "b.txt"}, Ui.Listed(ftp.AffichDirectoriesFTP_Lsb))
                    Assert.Equal("127.0.0.1", ftp.FTPurl_Lbl.Text)
                    Assert.Empty(Ui.Shown)
                    ftp.Close()
@@ -79,7 +75,7 @@ Public Class FtpTests
                    ftp.FTPurl_Txt.Text = ""
                    ftp.RFRSH_Btn.PerformClick()
                    Assert.Equal({"Write or open FTP config first!"}, Ui.Shown)
-                   Assert.Equal({"a.txt"}, Listed(ftp))
+                   Assert.Equal({"a.txt"}, Ui.Listed(ftp.AffichDirectoriesFTP_Lsb))
                    ftp.Close()
                End Sub)
     End Sub
@@ -90,7 +86,7 @@ Public Class FtpTests
                    Dim ftp = Connect()
                    ftp.Racine_Mnu.PerformClick()
                    Assert.Equal("/", ftp.FTPdir_Txt.Text)
-                   Assert.Contains(folder, Listed(ftp))
+                   Assert.Contains(folder, Ui.Listed(ftp.AffichDirectoriesFTP_Lsb))
                    ftp.Close()
                End Sub)
     End Sub
@@ -103,7 +99,7 @@ Public Class FtpTests
                    Dim ftp = Connect()
                    Pick(ftp, "sub", "OnDoubleClick")
                    Assert.Equal("/" & folder & "/sub/", ftp.FTPdir_Txt.Text)
-                   Assert.Equal({"inner.txt"}, Listed(ftp))
+                   Assert.Equal({"inner.txt"}, Ui.Listed(ftp.AffichDirectoriesFTP_Lsb))
                    Dim backup As String = Path.Combine(Ui.AppDir, "backup", "inner.txt")
                    File.Delete(backup)
                    Pick(ftp, "inner.txt", "OnDoubleClick")
@@ -144,7 +140,7 @@ Public Class FtpTests
                    Dim ftp = Connect()
                    ftp.CopyFile_Btn.PerformClick()
                    Assert.Equal("up.txt", File.ReadAllText(Path.Combine(ServerFolder, "up.txt")))
-                   Assert.Equal({"up.txt"}, Listed(ftp))
+                   Assert.Equal({"up.txt"}, Ui.Listed(ftp.AffichDirectoriesFTP_Lsb))
                    Ui.Forms.Main_Frm.CloseAllChild_Mnu.PerformClick()
                End Sub)
     End Sub
@@ -160,7 +156,7 @@ Public Class FtpTests
                    Ui.Answer("Yes")
                    ftp.DeleteFileFTP_Btn.PerformClick()
                    Assert.False(File.Exists(Path.Combine(ServerFolder, "gone.txt")))
-                   Assert.Equal({"stays.txt"}, Listed(ftp))
+                   Assert.Equal({"stays.txt"}, Ui.Listed(ftp.AffichDirectoriesFTP_Lsb))
                    ftp.Close()
                End Sub)
     End Sub
@@ -172,7 +168,7 @@ Public Class FtpTests
                    Ui.Answer("made")
                    ftp.CreateDirectory_Btn.PerformClick()
                    Assert.True(Directory.Exists(Path.Combine(ServerFolder, "made")))
-                   Assert.Equal({"made"}, Listed(ftp))
+                   Assert.Equal({"made"}, Ui.Listed(ftp.AffichDirectoriesFTP_Lsb))
                    Pick(ftp, "made", "OnDoubleClick")
                    ftp.DeleteDirectory_Btn.PerformClick()
                    Assert.False(Directory.Exists(Path.Combine(ServerFolder, "made")))

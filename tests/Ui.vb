@@ -86,6 +86,11 @@ Public NotInheritable Class Ui
         Return folder
     End Function
 
+    ''' <summary>The names a list box shows, in order.</summary>
+    Public Shared Function Listed(list As ListBox) As String()
+        Return list.Items.Cast(Of Object).Select(Function(i) i.ToString()).OrderBy(Function(n) n).ToArray()
+    End Function
+
     ''' <summary>Clicks a menu item of the shown main window and returns the child window it opens.</summary>
     Public Shared Function NewChild(item As ToolStripMenuItem) As Form
         Dim main = Forms.Main_Frm
