@@ -226,6 +226,7 @@ Public Class NewDirectories_Frm
                 End If
                 FBD2.Dispose()
             End If
+            NewDirectories_Frm_Activated(sender, e) ' hands the listed folder to Main_Frm for 7Zip
         Catch ex As Exception
             Main_Frm.AlertERROR("SelectNewDirectories_Btn_Click -- NewDirectories_Frm", ex.Message & "--" & ex.GetType.ToString)
         End Try

@@ -25,6 +25,7 @@ Public Class OpenRecentProject_Frm
 
     Public Sub PlaceLoc()
         ' Aligns with the main form's left edge, 70 pixels below its top, and matches its width.
+        StartPosition = FormStartPosition.Manual ' keeps this place, which CenterScreen would replace under Mono
         Location = New Point(Main_Frm.Location.X, Main_Frm.Location.Y + 70) 'place la Form
         Width = Main_Frm.Width 'redim la width
     End Sub

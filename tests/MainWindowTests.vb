@@ -79,16 +79,12 @@ Public Class MainWindowTests
     Public Sub SevenZipZipsTheActiveLocalFolderIntoItself()
         Ui.Run(Sub()
                    Dim folder As String = Ui.NewFolder("a.txt", "b.log")
-                   Dim main = Ui.Forms.Main_Frm
-                   main.Show()
-                   main.ValOpenDirectorySysteme = "ON"
-                   main.OpenDirectorySysteme = folder
-                   main.OpenDirectoryLSB()
+                   Ui.OpenFolder(folder)
                    Ui.Forms.Main_Frm.Zip_Mnu.PerformClick()
                    Dim archive As String = Path.Combine(folder, "data.zip")
                    Ui.WaitFor(Function() ZipHolds(archive, "data/a.txt", "data/b.log"))
                    Assert.Equal({"Archive create successful"}, Ui.Shown)
-                   main.CloseAllChild_Mnu.PerformClick()
+                   Ui.Forms.Main_Frm.CloseAllChild_Mnu.PerformClick()
                End Sub)
     End Sub
 
@@ -97,7 +93,7 @@ Public Class MainWindowTests
             Using zip As ZipArchive = ZipFile.OpenRead(archive)
                 Return names.All(Function(n) zip.Entries.Any(Function(entry) entry.FullName = n))
             End Using
-        Catch ex As IOException
+        Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is InvalidDataException ' still being written
             Return False
         End Try
     End Function

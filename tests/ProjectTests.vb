@@ -42,6 +42,7 @@ Public Class ProjectTests
                    main.OpenRecentProject_Mnu.PerformClick()
                    Dim recent = Ui.Forms.OpenRecentProject_Frm
                    Assert.Equal({"/one.prj", "/two.prj"}, recent.ProjetsRecents_Lst.Items.Cast(Of String))
+                   Assert.Equal(New Drawing.Point(main.Left, main.Top + 70), recent.Location)
                    main.Location = New Drawing.Point(main.Left + 30, main.Top + 20)
                    Assert.Equal(New Drawing.Point(main.Left, main.Top + 70), recent.Location)
                    Assert.Equal(main.Width, recent.Width)
