@@ -64,7 +64,7 @@ Class DirectoryTreeView
             ' drive C.
             If drive = "C:\" Then SelectedNode = newnode
         Next drive
-        ' Replaces the first drive's children with nodes that carry no image indices.
+        ' Lists the first drive's children again, with the same image indices as AddDirectories.
         Explor(Nodes(0))
         EndUpdate()
     End Sub
@@ -73,7 +73,7 @@ Class DirectoryTreeView
             [Node].Nodes.Clear()
             Dim sdir As String
             For Each sdir In Directory.GetDirectories([Node].FullPath)
-                [Node].Nodes.Add(Path.GetFileName(sdir))
+                [Node].Nodes.Add(New TreeNode(Path.GetFileName(sdir), 1, 2))
             Next sdir
         Catch
             'Completely ignore

@@ -247,43 +247,45 @@ Public Class FTPdirectories_Frm
             myFTPrequest.Method = Net.WebRequestMethods.Ftp.ListDirectory
             myFTPrequest.Credentials = New Net.NetworkCredential(Main_Frm.FTPusername_Txt.Text, Main_Frm.FTPpwd_Txt.Text)
 
-            Dim myFTPresponse As Net.FtpWebResponse = myFTPrequest.GetResponse()
-            Dim myFTPresponseStream As Stream = myFTPresponse.GetResponseStream()
-            Dim myFTPresponseStreamReader As StreamReader = New StreamReader(myFTPresponseStream)
+            Using myFTPresponse As Net.FtpWebResponse = myFTPrequest.GetResponse()
+                Dim myFTPresponseStream As Stream = myFTPresponse.GetResponseStream()
+                Using myFTPresponseStreamReader As StreamReader = New StreamReader(myFTPresponseStream)
 
-            Dim sw As StreamWriter = New StreamWriter(FTPsaveresult)
-            sw.Write(myFTPresponseStreamReader.ReadToEnd())
-            NbrFileInDirectory.Text = "Status " & myFTPresponse.StatusDescription
-
-            sw.Close()
-            myFTPresponseStreamReader.Close()
-            myFTPresponse.Close()
+                    Using sw As StreamWriter = New StreamWriter(FTPsaveresult)
+                        sw.Write(myFTPresponseStreamReader.ReadToEnd())
+                        NbrFileInDirectory.Text = "Status " & myFTPresponse.StatusDescription
+                    End Using
+                End Using
+            End Using
         Catch ex As Exception
             NbrFileInDirectory.Text = ex.ToString
+            ' The callers load the listing file next: a failed listing must not pass for one.
+            Throw
         End Try
     End Sub
 
     Private Sub FTP_UploadFile(fileSEND As String, nameFILE As String)
+        Dim objFTP As New FTPConnection
         Try
             ChangeCONF()
 
-            Dim objFTP As New FTPConnection
             objFTP.ServerAddress = Main_Frm.FTPurl_Txt.Text
             objFTP.UserName = Main_Frm.FTPusername_Txt.Text
             objFTP.Password = Main_Frm.FTPpwd_Txt.Text
             objFTP.Connect()
             objFTP.TransferType = FTPTransferType.BINARY
             objFTP.UploadFile(fileSEND, Main_Frm.FTPdir_Txt.Text & nameFILE)
-            objFTP.Close()
 
             ConnectRefresh()
         Catch ex As Exception
             NbrFileInDirectory.Text = ex.ToString
+        Finally
+            objFTP.Close()
         End Try
     End Sub
     Public Sub FTP_DownloadFile(fileDOWNLOAD As String, nameFILE As String)
+        Dim objFTP As New FTPConnection
         Try
-            Dim objFTP As New FTPConnection
             objFTP.ServerAddress = Main_Frm.FTPurl_Txt.Text
             objFTP.UserName = Main_Frm.FTPusername_Txt.Text
             objFTP.Password = Main_Frm.FTPpwd_Txt.Text
@@ -291,10 +293,11 @@ Public Class FTPdirectories_Frm
             objFTP.TransferType = FTPTransferType.BINARY
             Dim localFile As String = BackupFilePath(nameFILE)
             objFTP.DownloadFile(localFile, fileDOWNLOAD)
-            objFTP.Close()
             System.Diagnostics.Process.Start(localFile)
         Catch ex As Exception
             NbrFileInDirectory.Text = ex.ToString
+        Finally
+            objFTP.Close()
         End Try
     End Sub
     Private Shared Function BackupFilePath(nameFILE As String) As String
@@ -307,28 +310,29 @@ Public Class FTPdirectories_Frm
     End Function
 
     Private Sub FTP_DeleteFile(nameFILE As String)
+        Dim objFTP As New FTPConnection
         Try
             Dim msg As String = "Delete file? " & Main_Frm.FTPurl_Txt.Text & nameFILE
             Dim title As String = "Delete file"
             Dim klick As DialogResult = MessageBox.Show(msg, title, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If klick = DialogResult.Yes Then
-                Dim objFTP As New FTPConnection
                 objFTP.ServerAddress = Main_Frm.FTPurl_Txt.Text
                 objFTP.UserName = Main_Frm.FTPusername_Txt.Text
                 objFTP.Password = Main_Frm.FTPpwd_Txt.Text
                 objFTP.Connect()
                 objFTP.DeleteFile(nameFILE)
-                objFTP.Close()
                 ConnectRefresh()
             End If
         Catch ex As Exception
             NbrFileInDirectory.Text = ex.ToString
+        Finally
+            objFTP.Close()
         End Try
     End Sub
 
     Private Sub FTP_DirectoryExist(nameDir As String)
+        Dim objFTP As New FTPConnection
         Try
-            Dim objFTP As New FTPConnection
             objFTP.ServerAddress = Main_Frm.FTPurl_Txt.Text
             objFTP.UserName = Main_Frm.FTPusername_Txt.Text
             objFTP.Password = Main_Frm.FTPpwd_Txt.Text
@@ -344,38 +348,41 @@ Public Class FTPdirectories_Frm
                 Dim filenametoDOWN As String = AffichDirectoriesFTP_Lsb.Text
                 FTP_DownloadFile(FTPdir_Txt.Text & filenametoDOWN, filenametoDOWN)
             End If
-            objFTP.Close()
         Catch ex As Exception
             NbrFileInDirectory.Text = ex.ToString
+        Finally
+            objFTP.Close()
         End Try
     End Sub
 
     Private Sub FTP_CreateDirectory(nameDir As String)
+        Dim objFTP As New FTPConnection
         Try
-            Dim objFTP As New FTPConnection
             objFTP.ServerAddress = Main_Frm.FTPurl_Txt.Text
             objFTP.UserName = Main_Frm.FTPusername_Txt.Text
             objFTP.Password = Main_Frm.FTPpwd_Txt.Text
             objFTP.Connect()
             objFTP.CreateDirectory(nameDir)
-            objFTP.Close()
             ConnectRefresh()
         Catch ex As Exception
             NbrFileInDirectory.Text = ex.ToString
+        Finally
+            objFTP.Close()
         End Try
     End Sub
 
     Private Sub FTP_DeleteDirectory(nameDir As String)
+        Dim objFTP As New FTPConnection
         Try
-            Dim objFTP As New FTPConnection
             objFTP.ServerAddress = Main_Frm.FTPurl_Txt.Text
             objFTP.UserName = Main_Frm.FTPusername_Txt.Text
             objFTP.Password = Main_Frm.FTPpwd_Txt.Text
             objFTP.Connect()
             objFTP.DeleteDirectory(nameDir)
-            objFTP.Close()
         Catch ex As Exception
             NbrFileInDirectory.Text = ex.ToString
+        Finally
+            objFTP.Close()
         End Try
     End Sub
 
@@ -433,11 +440,13 @@ Public Class FTPdirectories_Frm
             objDES.IV = Encoding.Default.GetBytes(sKey)
             Dim objFileStreamRead As New FileStream(sInputFilename, FileMode.Open, FileAccess.Read)
             Dim objICryptoTransform As ICryptoTransform = objDES.CreateDecryptor()
-            Dim objCryptoStream As New CryptoStream(objFileStreamRead, objICryptoTransform, CryptoStreamMode.Read)
-            Dim sw As StreamWriter = New StreamWriter(sOutputFilename)
-            sw.Write(New StreamReader(objCryptoStream).ReadToEnd())
-            sw.Flush()
-            sw.Close()
+            ' Closing the crypto stream closes the config file as well.
+            Using objCryptoStream As New CryptoStream(objFileStreamRead, objICryptoTransform, CryptoStreamMode.Read)
+                Dim sw As StreamWriter = New StreamWriter(sOutputFilename)
+                sw.Write(New StreamReader(objCryptoStream).ReadToEnd())
+                sw.Flush()
+                sw.Close()
+            End Using
         Catch err As Exception
             Main_Frm.AlertERROR("DecryptFile -- FTPdirectories_Frm", err.Message & "--" & err.GetType.ToString)
         End Try

@@ -27,19 +27,23 @@ Public Class Main_Frm
 
     Private Async Sub VerifyUPDT(softName As String, annoncE As Integer)
         Try
-            Dim keyClient As HttpClient = New HttpClient()
-            Dim keyResponse As HttpResponseMessage = Await keyClient.GetAsync(updt)
-            Dim keyLocal As String = Await keyResponse.Content.ReadAsStringAsync
-            ' The whole response body must equal versionNow exactly. Any other body leads to the
-            ' update prompt.
-            If versionNow = keyLocal Then
-                If annoncE = 1 Then
-                    MessageBox.Show("No update available.", softName)
-                End If
-                Return
-            Else
-                AnnonceUpdate(softName)
-            End If
+            Using keyClient As HttpClient = New HttpClient()
+                Using keyResponse As HttpResponseMessage = Await keyClient.GetAsync(updt)
+                    ' An error page throws here and is reported below, not read as a version.
+                    keyResponse.EnsureSuccessStatusCode()
+                    Dim keyLocal As String = Await keyResponse.Content.ReadAsStringAsync
+                    ' The response body, without surrounding white space such as a final line
+                    ' break, must equal versionNow. Any other body leads to the update prompt.
+                    If versionNow = keyLocal.Trim() Then
+                        If annoncE = 1 Then
+                            MessageBox.Show("No update available.", softName)
+                        End If
+                        Return
+                    Else
+                        AnnonceUpdate(softName)
+                    End If
+                End Using
+            End Using
 
         Catch ex As Exception
             AlertERROR("VerifyUPDT", ex.Message)
@@ -291,7 +295,8 @@ Public Class Main_Frm
     End Sub
 
     Private Sub Quitter_Mnu_Click(sender As Object, e As EventArgs) Handles Quitter_Mnu.Click
-        End
+        ' Closing the main window ends the program through FormClosed, which cleans up and saves.
+        Me.Close()
     End Sub
     'Open theme Local
     Sub OpenDirectoryLSB()
@@ -465,6 +470,9 @@ Public Class Main_Frm
                     p.StartInfo = psi
 
                     p.Start()
+                    ' Success is announced only once 7za has ended without an error.
+                    p.WaitForExit()
+                    If p.ExitCode <> 0 Then Throw New IOException("7za ended with exit code " & p.ExitCode)
                     MessageBox.Show("Archive create successful", "DirectExplore", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             End If
@@ -483,11 +491,12 @@ Public Class Main_Frm
     End Sub
 
     Private Sub ConfFormSizeAxesSave()
-        'Setting Resize form
-        My.Settings.cnf_WithForm = Me.Width
-        My.Settings.cnf_HeightForm = Me.Height
-        My.Settings.cnf_XposForm = Me.Location.X
-        My.Settings.cnf_YposForm = Me.Location.Y
+        'Setting Resize form; a minimized window saves the size and place it had before
+        Dim place As Rectangle = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds, Me.Bounds)
+        My.Settings.cnf_WithForm = place.Width
+        My.Settings.cnf_HeightForm = place.Height
+        My.Settings.cnf_XposForm = place.X
+        My.Settings.cnf_YposForm = place.Y
         ' Values assigned above persist only after Save.
         My.Settings.Save()
 
@@ -554,9 +563,9 @@ Public Class Main_Frm
                 ' This depends on WorkingDirectory being APPDIR and on the backup folder that
                 ' Main_Frm_Load creates.
                 sw.WriteLine("cd backup")
-                ' del *.* asks for confirmation, so echo pipes an answer into that prompt to let
-                ' the command run unattended.
-                sw.WriteLine("echo O | del *.*")
+                ' /Q deletes *.* without the confirmation prompt, whose answer letter depends on
+                ' the system's language, so the command runs unattended.
+                sw.WriteLine("del /Q *.*")
             Else
                 sw.WriteLine("del *.ica")
             End If

@@ -333,9 +333,9 @@ Public Class NewDirectories_Frm
     Private Sub SuppressFile_Btn_Click(sender As Object, e As EventArgs) Handles SuppressFile_Btn.Click
         ' renvoi dans le répertoire de backup un fichier et le supprime 
         Try
-            ' Deletion happens only when the selected file's folder is this window's folder. A
-            ' selection made in another folder is ignored.
-            If Main_Frm.operationRepertoryFileSelect_Txt.Text = URLdirectories_Txt.Text Then
+            ' Deletion happens only when the selected file's folder is this window's folder and a
+            ' file name is chosen. A selection made in another folder is ignored.
+            If Main_Frm.operationRepertoryFileSelect_Txt.Text = URLdirectories_Txt.Text And Main_Frm.NameFile_Txt.Text <> "" Then
 
                 ' Backups go to the "backup" folder under the application directory, which must
                 ' exist or File.Copy throws. A name already present there gets the time prefix, as
@@ -372,23 +372,25 @@ Public Class NewDirectories_Frm
 
     Public Sub FTP_DownloadFile(fileDOWNLOAD As String, nameFILE As String)
         ' download File 
+        ' Server and credentials are read from Main_Frm at each call, and a new connection is
+        ' opened for every download.
+        Dim ftpc As FTPConnection = New FTPConnection With {
+            .ServerAddress = Main_Frm.FTPurl_Txt.Text,
+            .UserName = Main_Frm.FTPusername_Txt.Text,
+            .Password = Main_Frm.FTPpwd_Txt.Text
+        }
         Try
-            ' Server and credentials are read from Main_Frm at each call, and a new connection is
-            ' opened for every download.
-            Dim ftpc As FTPConnection = New FTPConnection With {
-                .ServerAddress = Main_Frm.FTPurl_Txt.Text,
-                .UserName = Main_Frm.FTPusername_Txt.Text,
-                .Password = Main_Frm.FTPpwd_Txt.Text
-            }
             ftpc.Connect()
             ' Binary mode keeps the bytes unchanged; ASCII mode would rewrite line endings.
             ftpc.TransferType = FTPTransferType.BINARY
             ' edtFTPnet takes the local path first, then the remote file name.
             ftpc.DownloadFile((Main_Frm.operationRepertorySelect_Txt.Text & "\" & nameFILE), fileDOWNLOAD)
-            ftpc.Close()
         Catch ex As Exception
-            ' Errors here go to the count label, not to AlertERROR.
-            NbrFileInDirectory.Text = ex.ToString
+            ' Reported through AlertERROR: the callers relist the folder, which rewrites the count
+            ' label, and the folder tree window calls this on a window that is not shown.
+            Main_Frm.AlertERROR("FTP_DownloadFile -- NewDirectories_Frm", ex.Message & "--" & ex.GetType.ToString)
+        Finally
+            ftpc.Close()
         End Try
     End Sub
 

@@ -31,8 +31,8 @@ Public Class RepDirectories_Frm
         ' Below the root "/" the tree gives "/\tmp", which Mono takes for a UNC path.
         DirWorkFile = tvea.Node.FullPath.Replace("/\", "/")
         flvFiles.ShowFiles(DirWorkFile)
-        ' Selecting a folder clears the chosen file name, so move and copy do nothing until a file
-        ' is chosen again.
+        ' Selecting a folder clears the chosen file name, so move, copy and delete do nothing until a
+        ' file is chosen again.
         Main_Frm.operationRepZip_Txt.Text = DirWorkFile
         Main_Frm.ZipFTPonoff_Txt.Text = "OFF"
         Main_Frm.NameFile_Txt.Text = ""
@@ -129,8 +129,8 @@ Public Class RepDirectories_Frm
         Dim DirTarget As String
         Dim result1 As String
         ' Deleting only works while the tree shows the folder of the file chosen in the main
-        ' window.
-        If Main_Frm.operationRepertoryFileSelect_Txt.Text = DirWorkFile Then
+        ' window, and a file name is chosen.
+        If Main_Frm.operationRepertoryFileSelect_Txt.Text = DirWorkFile And Main_Frm.NameFile_Txt.Text <> "" Then
             ' Same time-prefix rule as moving, applied to the backup folder under the startup
             ' path.
             If System.IO.File.Exists(APPDIR & "\backup\" & Main_Frm.NameFile_Txt.Text) Then

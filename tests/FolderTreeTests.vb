@@ -83,6 +83,12 @@ Public Class FolderTreeTests
                    Ui.Raise(list, "OnClick")
                    Dim main = Ui.Forms.Main_Frm
                    Assert.Equal({"moved.txt", "OFF"}, {main.NameFile_Txt.Text, main.FTPformFile})
+                   Dim tree = CType(from.SplitContainer1.Panel1.Controls(0), TreeView)
+                   Ui.Raise(tree, "OnAfterSelect", New TreeViewEventArgs(tree.SelectedNode)) ' clears the file name
+                   from.SuppressFile_Btn.PerformClick()
+                   Assert.True(File.Exists(Path.Combine(source, "moved.txt")))
+                   list.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "moved.txt").Selected = True
+                   Ui.Raise(list, "OnClick")
                    here.DeplaceFile_Btn.PerformClick()
                    Assert.True(File.Exists(Path.Combine(target, "moved.txt")))
                    Assert.False(File.Exists(Path.Combine(source, "moved.txt")))

@@ -126,6 +126,9 @@ Public Class FtpTests
                    tree.CopyFile_Btn.PerformClick()
                    Assert.Equal("server remote.bin", File.ReadAllText(Path.Combine(treeFolder, "remote.bin")))
                    Assert.Empty(Ui.Shown)
+                   File.Delete(Path.Combine(ServerFolder, "remote.bin"))
+                   window.CopyFile_Btn.PerformClick()
+                   Assert.StartsWith("Error, the program will continue!", Ui.Shown.Single())
                    Ui.Forms.Main_Frm.CloseAllChild_Mnu.PerformClick()
                End Sub)
     End Sub

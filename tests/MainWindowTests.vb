@@ -84,6 +84,10 @@ Public Class MainWindowTests
                    Dim archive As String = Path.Combine(folder, "data.zip")
                    Ui.WaitFor(Function() ZipHolds(archive, "data/a.txt", "data/b.log"))
                    Assert.Equal({"Archive create successful"}, Ui.Shown)
+                   Ui.OpenFolder(Ui.NewFolder("data.zip")) ' a data.zip that is no archive: 7za fails
+                   Ui.Forms.Main_Frm.Zip_Mnu.PerformClick()
+                   Ui.WaitFor(Function() Ui.Shown.Count = 2)
+                   Assert.StartsWith("Error, the program will continue!", Ui.Shown(1))
                    Ui.Forms.Main_Frm.CloseAllChild_Mnu.PerformClick()
                End Sub)
     End Sub

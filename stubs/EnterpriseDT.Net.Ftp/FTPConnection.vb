@@ -25,8 +25,9 @@ Public Class FTPConnection
         client.Connect()
     End Sub
 
+    ' Closes the connection; a connection that never connected has nothing to close.
     Public Sub Close()
-        client.Disconnect()
+        client?.Disconnect()
     End Sub
 
     Public Sub DownloadFile(localPath As String, remoteFile As String)
