@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Security.Cryptography
 Imports System.Text
-Imports EnterpriseDT.Net
 Imports EnterpriseDT.Net.Ftp
 Public Class FTPdirectories_Frm
     Public FTPsaveresult As String = ""

@@ -1,8 +1,4 @@
-Imports System.Diagnostics
-Imports System.Drawing
 Imports System.IO
-Imports System.Windows.Forms
-Imports System.ComponentModel
 
 Friend Class FileListView
     Inherits ListView

@@ -1,9 +1,5 @@
 Imports System.IO
 Imports System.Net.Http
-Imports Microsoft.VisualBasic.Logging
-Imports System.ComponentModel
-Imports System.Text
-Imports Microsoft.VisualBasic.CompilerServices
 
 Public Class Main_Frm
 
