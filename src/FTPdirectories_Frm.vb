@@ -155,8 +155,7 @@ Public Class FTPdirectories_Frm
             newVARopnCnf.ShowDialog()
             If Err.Number = 32755 Then Exit Sub
             If Len(newVARopnCnf.FileName) = 0 Then Exit Sub
-            Dim NameFile As String = newVARopnCnf.FileName
-            OpnConfFTPfile(NameFile)
+            OpnConfFTPfile(newVARopnCnf.FileName)
             newVARopnCnf = Nothing
         Catch err As Exception
             Main_Frm.AlertERROR("OpnSaveCNF_Mnu_Click -- FTPdirectories_Frm", err.Message & "--" & err.GetType.ToString)

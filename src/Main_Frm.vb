@@ -303,7 +303,6 @@ Public Class Main_Frm
                 ValColorTheme = 0
             End If
             Dim newMDIChild As New NewDirectories_Frm()
-            Dim fff As NewDirectories_Frm = newMDIChild  'lui passer une variable
 
             ' Set the Parent Form of the Child window.
             newMDIChild.MdiParent = Me
@@ -313,7 +312,7 @@ Public Class Main_Frm
             ' Show, and OnOffBTN goes back to ON so that system-folder and dropped-project windows
             ' do not get it.
             If OnOffBTN = "OFF" Then
-                fff.SelectNewDirectories_Btn.Visible = True
+                newMDIChild.SelectNewDirectories_Btn.Visible = True
             End If
 
             OnOffBTN = "ON"
@@ -391,7 +390,6 @@ Public Class Main_Frm
     'Recherche nouveau project open 
     Public Function SaveProjectOpen(NameProjectOpenSave As String)
         ' The argument is returned unchanged. With no As clause, the return type is Object.
-        Dim ReturnSave As Object = NameProjectOpenSave
         Try
             ' FindStringExact ignores case and only checks the list loaded from project.log. Paths
             ' differing only by case are therefore treated as already saved.
@@ -405,7 +403,7 @@ Public Class Main_Frm
         Catch ex As Exception
             AlertERROR("SaveProjectOpen", ex.Message & "--" & ex.GetType.ToString)
         End Try
-        Return ReturnSave
+        Return NameProjectOpenSave
     End Function
     'Check Drag and Drop file representation
     Private Sub Main_Frm_DragEnter(sender As Object, e As DragEventArgs) Handles MyBase.DragEnter
@@ -581,8 +579,6 @@ Public Class Main_Frm
         ' caller.
         Dim MsgRetrun As String = "Error, the program will continue! Log file here: " & APPDIR & "\errorFile.log"
 
-        Dim NumRetrun As String = numERROR
-
         'Write Error log file
         ' Open the file to append to.
         Dim sw As StreamWriter = File.AppendText(APPDIR & "\errorFile.log")
@@ -599,7 +595,7 @@ Public Class Main_Frm
         sw.WriteLine() 'Write a newline
         sw.Close()
         MessageBox.Show(MsgRetrun, "DirectExplore - Error -", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        Return NumRetrun
+        Return numERROR
     End Function
 
 End Class

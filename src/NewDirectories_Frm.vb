@@ -412,7 +412,6 @@ Public Class NewDirectories_Frm
                 ' that the buttons use.
                 Dim files() As String = e.Data.GetData(DataFormats.FileDrop)
                 Main_Frm.operationRepertorySelect_Txt.Text = URLdirectories_Txt.Text
-                Dim FileDirectory As String = Main_Frm.operationFileSelect_Txt.Text
                 Dim NewFileDirectory As String = Main_Frm.operationRepertorySelect_Txt.Text & "\" & Path.GetFileName(files(0))
                 If File.Exists(Main_Frm.operationRepertorySelect_Txt.Text & "\" & Path.GetFileName(files(0))) = True Then
                     MessageBox.Show(ValVerifcopyfile, "DirectExplore", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
