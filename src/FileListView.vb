@@ -196,8 +196,8 @@ Friend Class FileListView
 ''' </summary>
 Private Sub FileListView_Click(sender As Object, e As EventArgs) Handles Me.Click
         For Each item As ListViewItem In SelectedItems
-            Main_Frm.NameFile_Txt.Text = item.Text.ToString
-            Main_Frm.operationFileSelect_Txt.Text = Path.Combine(strDirectory, item.Text.ToString)
+            Main_Frm.NameFile_Txt.Text = item.Text
+            Main_Frm.operationFileSelect_Txt.Text = Path.Combine(strDirectory, item.Text)
             Main_Frm.operationRepertoryFileSelect_Txt.Text = strDirectory
             Main_Frm.FTPformFile = "OFF"
         Next

@@ -535,7 +535,7 @@ Public Class Main_Frm
 
     End Sub
     ' Execute CMD with cleanup arg process
-    Private Sub CMDexecClean(ValueSend As String)
+    Private Sub CMDexecClean(ValueSend As Integer)
         Try
             Dim p As New Process()
             Dim psi As New ProcessStartInfo()
@@ -550,10 +550,8 @@ Public Class Main_Frm
 
             p.Start()
             Dim sw As StreamWriter = p.StandardInput
-            ' ValueSend arrives as a string and CDbl converts it. A value of 1 empties the backup
-            ' folder, and any other number deletes *.ica in APPDIR. A non-numeric value throws,
-            ' and the Catch below handles it.
-            If CDbl(ValueSend) = 1 Then 'Clean cmd
+            ' A value of 1 empties the backup folder, and any other number deletes *.ica in APPDIR.
+            If ValueSend = 1 Then 'Clean cmd
                 ' This depends on WorkingDirectory being APPDIR and on the backup folder that
                 ' Main_Frm_Load creates.
                 sw.WriteLine("cd backup")
@@ -565,7 +563,7 @@ Public Class Main_Frm
             End If
             sw.WriteLine("exit")
             sw.Close()
-            If CDbl(ValueSend) = 1 Then 'Clean cmd
+            If ValueSend = 1 Then 'Clean cmd
                 MessageBox.Show("Folder cleanup ok", "DirectExplore", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
