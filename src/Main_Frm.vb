@@ -459,7 +459,7 @@ Public Class Main_Frm
                     ' The 7-Zip "u" command adds to or updates an existing archive of that name,
                     ' and -mtc=on stores file creation times. 7za.exe has no path, so it must be
                     ' reachable from the process search path.
-                    psi.Arguments = "u " & Chr(34) & operationRepZip_Txt.Text & "\" & NameFolderZip & ".zip" & Chr(34) & " " & Chr(34) & operationRepZip_Txt.Text & Chr(34) & " -mtc=on"
+                    psi.Arguments = "u " & ControlChars.Quote & operationRepZip_Txt.Text & "\" & NameFolderZip & ".zip" & ControlChars.Quote & " " & ControlChars.Quote & operationRepZip_Txt.Text & ControlChars.Quote & " -mtc=on"
                     psi.UseShellExecute = False
                     p.StartInfo = psi
 
