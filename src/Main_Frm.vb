@@ -23,14 +23,14 @@ Public Class Main_Frm
 
     Private Async Sub VerifyUPDT(softName As String, annoncE As Integer)
         Try
-            Using keyClient As HttpClient = New HttpClient()
-                Using keyResponse As HttpResponseMessage = Await keyClient.GetAsync(updt)
+            Using updtClient As HttpClient = New HttpClient()
+                Using updtResponse As HttpResponseMessage = Await updtClient.GetAsync(updt)
                     ' An error page throws here and is reported below, not read as a version.
-                    keyResponse.EnsureSuccessStatusCode()
-                    Dim keyLocal As String = Await keyResponse.Content.ReadAsStringAsync
+                    updtResponse.EnsureSuccessStatusCode()
+                    Dim versionPublished As String = Await updtResponse.Content.ReadAsStringAsync
                     ' The response body, without surrounding white space such as a final line
                     ' break, must equal versionNow. Any other body leads to the update prompt.
-                    If versionNow = keyLocal.Trim() Then
+                    If versionNow = versionPublished.Trim() Then
                         If annoncE = 1 Then
                             MessageBox.Show("No update available.", softName)
                         End If
