@@ -313,17 +313,17 @@ Public Class NewDirectories_Frm
                 Dim valseek As Integer = 0
                 Dim sep2 = "/"
                 ' The 1-based position of the first "/" is also the 0-based index just past it. So
-                ' "dir/file.zip" gives 4 and faut is "file.zip". With no "/", InStr returns 0 and
-                ' the whole name is kept.
+                ' "dir/file.zip" gives 4 and NewNameFile is "file.zip". With no "/", InStr returns 0
+                ' and the whole name is kept.
                 valseek = InStr(Main_Frm.NameFileFTP_Txt.Text, sep2)
-                Dim faut As String = Main_Frm.NameFileFTP_Txt.Text.Substring(valseek)
+                Dim NewNameFile As String = Main_Frm.NameFileFTP_Txt.Text.Substring(valseek)
                 ' FTP_DownloadFile reads the local destination from operationRepertorySelect_Txt,
                 ' so it must be set before the call.
                 Main_Frm.operationRepertorySelect_Txt.Text = URLdirectories_Txt.Text
                 Main_Frm.operationRepertoryFileSelect_Txt.Text = URLdirectories_Txt.Text
                 ' No separator is inserted, so FTPdir_Txt must end with "/" for the remote path to
                 ' be valid.
-                FTP_DownloadFile(Main_Frm.FTPdir_Txt.Text & faut, faut)
+                FTP_DownloadFile(Main_Frm.FTPdir_Txt.Text & NewNameFile, NewNameFile)
                 GoDirectoryURL()
             End If
         Catch ex As Exception

@@ -8,7 +8,7 @@ Public Class RepDirectories_Frm
     Dim DirWorkFile As String
     ReadOnly APPDIR As String = Application.StartupPath
 
-    Private Sub ExplorerStyleViewer_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+    Private Sub RepDirectories_Frm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         flvFiles = New FileListView
         SplitContainer1.Panel2.Controls.Add(flvFiles)
         flvFiles.Dock = DockStyle.Fill
@@ -58,7 +58,7 @@ Public Class RepDirectories_Frm
     Private Sub DeplaceFile_Btn_Click(sender As Object, e As EventArgs) Handles DeplaceFile_Btn.Click
         Dim DirSource As String
         Dim DirTarget As String
-        Dim result1 As String
+        Dim NewNameFile As String
         ' Moving needs a target folder other than the file's own folder, and a chosen file name.
         If Main_Frm.operationRepertoryFileSelect_Txt.Text <> DirWorkFile Then
             If Main_Frm.NameFile_Txt.Text <> "" Then
@@ -67,11 +67,11 @@ Public Class RepDirectories_Frm
                         ' If a file of that name is already here, the copy gets the time as a
                         ' prefix; colons are swapped for dots because Windows file names cannot
                         ' hold them, so 14:05:09 gives 14.05.09_report.txt.
-                        result1 = TimeString
-                        result1 = Replace(result1, ":", ".")
-                        result1 = result1 & "_" & Main_Frm.NameFile_Txt.Text
+                        NewNameFile = TimeString
+                        NewNameFile = Replace(NewNameFile, ":", ".")
+                        NewNameFile = NewNameFile & "_" & Main_Frm.NameFile_Txt.Text
                         DirSource = Main_Frm.operationFileSelect_Txt.Text
-                        DirTarget = DirWorkFile & "\" & result1
+                        DirTarget = DirWorkFile & "\" & NewNameFile
                         System.IO.File.Move(DirSource, DirTarget)
                         flvFiles.ShowFiles(DirWorkFile)
                     Else
@@ -89,15 +89,15 @@ Public Class RepDirectories_Frm
     Private Sub CopyFile_Btn_Click(sender As Object, e As EventArgs) Handles CopyFile_Btn.Click
         Dim DirSource As String
         Dim DirTarget As String
-        Dim result1 As String
+        Dim NewNameFile As String
         If Main_Frm.FTPformFile = "OFF" Then
             If Main_Frm.NameFile_Txt.Text <> "" Then
                 If System.IO.File.Exists(DirWorkFile & "\" & Main_Frm.NameFile_Txt.Text) Then
-                    result1 = TimeString
-                    result1 = Replace(result1, ":", ".")
-                    result1 = result1 & "_" & Main_Frm.NameFile_Txt.Text
+                    NewNameFile = TimeString
+                    NewNameFile = Replace(NewNameFile, ":", ".")
+                    NewNameFile = NewNameFile & "_" & Main_Frm.NameFile_Txt.Text
                     DirSource = Main_Frm.operationFileSelect_Txt.Text
-                    DirTarget = DirWorkFile & "\" & result1
+                    DirTarget = DirWorkFile & "\" & NewNameFile
                     System.IO.File.Copy(DirSource, DirTarget)
                     flvFiles.ShowFiles(DirWorkFile)
                 Else
@@ -116,10 +116,10 @@ Public Class RepDirectories_Frm
             ' the first slash: "pub/a.zip" gives 4 and "a.zip". With no slash, InStr gives 0 and
             ' the whole name is kept.
             Start = InStr(Main_Frm.NameFileFTP_Txt.Text, Find)
-            result1 = Main_Frm.NameFileFTP_Txt.Text.Substring(Start)
+            NewNameFile = Main_Frm.NameFileFTP_Txt.Text.Substring(Start)
             Main_Frm.operationRepertorySelect_Txt.Text = DirWorkFile
             Main_Frm.operationRepertoryFileSelect_Txt.Text = DirWorkFile
-            NewDirectories_Frm.FTP_DownloadFile(Main_Frm.FTPdir_Txt.Text & result1, result1)
+            NewDirectories_Frm.FTP_DownloadFile(Main_Frm.FTPdir_Txt.Text & NewNameFile, NewNameFile)
             flvFiles.ShowFiles(DirWorkFile)
         End If
     End Sub
@@ -127,18 +127,18 @@ Public Class RepDirectories_Frm
     Private Sub SuppressFile_Btn_Click(sender As Object, e As EventArgs) Handles SuppressFile_Btn.Click
         Dim DirSource As String
         Dim DirTarget As String
-        Dim result1 As String
+        Dim NewNameFile As String
         ' Deleting only works while the tree shows the folder of the file chosen in the main
         ' window, and a file name is chosen.
         If Main_Frm.operationRepertoryFileSelect_Txt.Text = DirWorkFile And Main_Frm.NameFile_Txt.Text <> "" Then
             ' Same time-prefix rule as moving, applied to the backup folder under the startup
             ' path.
             If System.IO.File.Exists(APPDIR & "\backup\" & Main_Frm.NameFile_Txt.Text) Then
-                result1 = TimeString
-                result1 = Replace(result1, ":", ".")
-                result1 = result1 & "_" & Main_Frm.NameFile_Txt.Text
+                NewNameFile = TimeString
+                NewNameFile = Replace(NewNameFile, ":", ".")
+                NewNameFile = NewNameFile & "_" & Main_Frm.NameFile_Txt.Text
                 DirSource = Main_Frm.operationFileSelect_Txt.Text
-                DirTarget = APPDIR & "\backup\" & result1
+                DirTarget = APPDIR & "\backup\" & NewNameFile
                 ' The copy runs before the delete, so if the copy throws, the source file stays in
                 ' place.
                 System.IO.File.Copy(DirSource, DirTarget)
