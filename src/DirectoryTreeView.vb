@@ -68,12 +68,12 @@ Class DirectoryTreeView
         Explor(Nodes(0))
         EndUpdate()
     End Sub
-    Private Sub Explor(ByVal [Node] As TreeNode)
+    Private Sub Explor(ByVal Node As TreeNode)
         Try
-            [Node].Nodes.Clear()
+            Node.Nodes.Clear()
             Dim sdir As String
-            For Each sdir In Directory.GetDirectories([Node].FullPath)
-                [Node].Nodes.Add(New TreeNode(Path.GetFileName(sdir), 1, 2))
+            For Each sdir In Directory.GetDirectories(Node.FullPath)
+                Node.Nodes.Add(New TreeNode(Path.GetFileName(sdir), 1, 2))
             Next sdir
         Catch
             'Completely ignore

@@ -406,7 +406,7 @@ Public Class FTPdirectories_Frm
             Dim objFileStreamRead As New FileStream(sInputFilename, FileMode.Open, FileAccess.Read)
             Dim objFileStreamWrite As New FileStream(sOutputFilename, FileMode.Create, FileAccess.Write)
             'Create a new Des object that is used to EncryptFile or DecryptFile a given CryptoStream
-            Dim objDES As ICryptoTransform = (New DESCryptoServiceProvider() With {
+            Dim objICryptoTransform As ICryptoTransform = (New DESCryptoServiceProvider() With {
                 .Key = Encoding.Default.GetBytes(sKey),
                 .IV = Encoding.Default.GetBytes(sKey)
             }).CreateEncryptor()
@@ -417,7 +417,7 @@ Public Class FTPdirectories_Frm
             ' -EncryptFile the read block
             ' -And write to the target stream
             ' -------------------------------------------------------------------
-            Dim objCryptoStream As New CryptoStream(objFileStreamWrite, objDES, CryptoStreamMode.Write)
+            Dim objCryptoStream As New CryptoStream(objFileStreamWrite, objICryptoTransform, CryptoStreamMode.Write)
             Dim arrInput(CInt(objFileStreamRead.Length - 1)) As Byte      'store length of open file in array
             objFileStreamRead.Read(arrInput, 0, arrInput.Length)      'read into the byte array
             objCryptoStream.Write(arrInput, 0, arrInput.Length)      'write to EncryptFile store
