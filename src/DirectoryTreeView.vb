@@ -28,8 +28,8 @@ Class DirectoryTreeView
     Public Sub AddDirectories(ByVal tn As TreeNode)
         ' Remove any dummy nodes (none right now)
         tn.Nodes.Clear()
-        ' Get the path; below the root "/" the tree gives "/\tmp", which Mono takes for a UNC path
-        Dim path As String = tn.FullPath.Replace("/\", "/")
+        ' Get the path
+        Dim path As String = FolderPath(tn)
         ' Use a DirectoryInfo object to access subdirectories
         Dim di As New DirectoryInfo(path)
         Dim diSub As DirectoryInfo
@@ -49,6 +49,12 @@ Class DirectoryTreeView
             tn.Nodes.Add(tnNew)
         Next diSub
     End Sub
+    ''' <summary>
+    ''' The folder of a node; below the root "/" the tree gives "/\tmp", which Mono takes for a UNC path.
+    ''' </summary>
+    Public Shared Function FolderPath(ByVal tn As TreeNode) As String
+        Return tn.FullPath.Replace("/\", "/")
+    End Function
     ''' <summary>
     ''' Function to refresh TreeView Layout
     ''' </summary>

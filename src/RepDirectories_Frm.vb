@@ -28,8 +28,7 @@ Public Class RepDirectories_Frm
     End Sub
 
     Public Sub DirectoryTreeViewOnAfterSelect(ByVal obj As Object, ByVal tvea As TreeViewEventArgs)
-        ' Below the root "/" the tree gives "/\tmp", which Mono takes for a UNC path.
-        DirWorkFile = tvea.Node.FullPath.Replace("/\", "/")
+        DirWorkFile = DirectoryTreeView.FolderPath(tvea.Node)
         flvFiles.ShowFiles(DirWorkFile)
         ' Selecting a folder clears the chosen file name, so move, copy and delete do nothing until a
         ' file is chosen again.
